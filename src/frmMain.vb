@@ -633,6 +633,11 @@ Public Class frmMain
 
     End Sub
 
+    'picMain on Mouse Down, keep the press point for panning (handler added in New)
+    Private Sub picMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        PanStartPoint = e.Location
+    End Sub
+
     'picMain on Mouse Move
     Private Sub picMain_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picMain.MouseMove
         ' Panning only works in normal mode. Fit-all switches picMain to Zoom, where the box
