@@ -681,6 +681,9 @@ Public Class frmMain
             ' The format is taken before the bitmap changes and is used for the save, so the copy
             ' is written in the opened file's format. The rotation is in place, so each click
             ' turns the already rotated image.
+            ' Mono's libgdiplus frees a shown RGB bitmap twice when it is turned in place (JPEG,
+            ' BMP), so a fresh copy with the same format is turned instead.
+            origbmp = origbmp.Clone
             origbmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
             ' Zoom, fit-all and print all size from bufferbmp, so it is refreshed after each turn
             ' to pick up the swapped width and height.
@@ -752,6 +755,7 @@ Public Class frmMain
             Dim FormatRaw As System.Drawing.Imaging.ImageFormat = origbmp.RawFormat
             ' These are the same steps as the clockwise turn, using Rotate270, so the two handlers
             ' have to be kept in step.
+            origbmp = origbmp.Clone
             origbmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
             bufferbmp = origbmp.Clone
             picMain.Image = origbmp
