@@ -12,9 +12,7 @@ Public Class MainWindowTests
 
     <TearDown>
     Public Sub CloseForms()
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            f.Dispose()
-        Next
+        CloseAllForms()
     End Sub
 
     <Test>

@@ -97,4 +97,10 @@ Module UiHelper
         If image IsNot Nothing Then Answer(Sub() Click(main.btnOpen), Sub(d) ChooseFile(d, image))
         Return main
     End Function
+
+    Public Sub CloseAllForms()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+    End Sub
 End Module

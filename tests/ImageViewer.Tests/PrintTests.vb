@@ -1,0 +1,71 @@
+<TestFixture>
+Public Class PrintTests
+    Private main As Global.ImageViewer.frmMain
+
+    <SetUp>
+    Public Sub OpenImage()
+        Settings.TimeToUpdate = 7
+        main = ShowMain(MakeImage(Path.Combine(TempDir(), "photo.png"), 400, 300, Imaging.ImageFormat.Png))
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        CloseAllForms()
+    End Sub
+
+    <Test>
+    Public Sub PrintShowsTheSettingsThenPrintsOnePage()
+        Dim pdfs As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim before As Integer = If(Directory.Exists(pdfs), Directory.GetFiles(pdfs).Length, 0)
+        Answer(Sub() Click(main.btnPrint),
+               Sub(f)
+                   Dim settings = CType(f, Global.ImageViewer.PrintSet)
+                   settings.selScale.Checked = False
+                   settings.selBorder.Checked = True
+                   Click(settings.btnExit)
+               End Sub,
+               Sub(dialog) Find(Of Button)(dialog, "OK").PerformClick())
+        Assert.IsFalse(Global.ImageViewer.GlobeVars.scaled)
+        Assert.IsTrue(Global.ImageViewer.GlobeVars.border)
+        'the default printer, CUPS-PDF, writes the page to ~/PDF
+        Dim until As Date = Now.AddSeconds(60)
+        Do Until (Directory.Exists(pdfs) AndAlso Directory.GetFiles(pdfs, "*.pdf").Length > before) Or Now > until
+            Threading.Thread.Sleep(500)
+        Loop
+        Assert.Greater(Directory.GetFiles(pdfs, "*.pdf").Length, before)
+    End Sub
+
+    'prints through pdoc_PrintPage onto a preview page and returns the area the image covers there
+    <TestCase(True, True, False), TestCase(True, False, True), TestCase(False, True, False), TestCase(False, False, False)>
+    Public Sub PrintPagePlacesTheImage(ByVal scaled As Boolean, ByVal border As Boolean, ByVal landscape As Boolean)
+        Global.ImageViewer.GlobeVars.scaled = scaled
+        Global.ImageViewer.GlobeVars.border = border
+        Dim doc = CType(Field(main, "_pdoc"), Printing.PrintDocument)
+        doc.DefaultPageSettings.Landscape = landscape
+        Dim preview As New Printing.PreviewPrintController
+        doc.PrintController = preview
+        doc.Print()
+        Dim page = CType(preview.GetPreviewPageInfo().Single().Image, Bitmap)
+
+        'scaled: the paper's width (its long side in landscape) keeping the 4:3 ratio; else the image's own 400x300
+        Dim paper As Printing.PaperSize = doc.DefaultPageSettings.PaperSize
+        Dim width As Integer = If(scaled, If(landscape, paper.Height, paper.Width), 400)
+        Dim height As Integer = If(scaled, CInt(width * 0.75), 300)
+        Dim inset As Integer = If(border, 20, 0)
+        Dim expected As New Rectangle(inset, inset, width - If(scaled, 2 * inset, 0), height - If(scaled, 2 * inset, 0))
+        expected.Intersect(New Rectangle(Point.Empty, page.Size))
+
+        Dim drawn As Rectangle = Rectangle.Empty
+        For y As Integer = 0 To page.Height - 1
+            For x As Integer = 0 To page.Width - 1
+                Dim c As Color = page.GetPixel(x, y)
+                If Math.Abs(CInt(c.R) - c.G) > 200 Then drawn = If(drawn.IsEmpty, New Rectangle(x, y, 1, 1), Rectangle.Union(drawn, New Rectangle(x, y, 1, 1)))
+            Next
+        Next
+        'smoothing may leave the outermost pixel row pale
+        Assert.That(drawn.Left, Iz.EqualTo(expected.Left).Within(1))
+        Assert.That(drawn.Top, Iz.EqualTo(expected.Top).Within(1))
+        Assert.That(drawn.Right, Iz.EqualTo(expected.Right).Within(1))
+        Assert.That(drawn.Bottom, Iz.EqualTo(expected.Bottom).Within(1))
+    End Sub
+End Class
