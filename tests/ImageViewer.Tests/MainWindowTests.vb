@@ -1,18 +1,11 @@
 <TestFixture>
 Public Class MainWindowTests
+    Inherits FormTests
     Private dir As String
 
     <SetUp>
     Public Sub Fresh()
         dir = TempDir()
-        Settings.TimeToUpdate = 7
-        Settings.UpdateIgnore = False
-        Settings.RotateReminderIgnore = False
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        CloseAllForms()
     End Sub
 
     <Test>

@@ -1,16 +1,11 @@
 <TestFixture>
 Public Class PrintTests
+    Inherits FormTests
     Private main As Global.ImageViewer.frmMain
 
     <SetUp>
     Public Sub OpenImage()
-        Settings.TimeToUpdate = 7
         main = ShowMain(MakeImage(Path.Combine(TempDir(), "photo.png"), 400, 300, Imaging.ImageFormat.Png))
-    End Sub
-
-    <TearDown>
-    Public Sub CloseForms()
-        CloseAllForms()
     End Sub
 
     <Test>

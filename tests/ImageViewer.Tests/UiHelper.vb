@@ -32,9 +32,12 @@ Module UiHelper
     'a handler runs from the dialog's own message loop, so it may open further dialogs
     Public Sub Answer(ByVal act As Action, ByVal ParamArray handlers() As Action(Of Form))
         Dim seen As New List(Of Form)
+        Dim deadline As Date = Now.AddSeconds(90)
         Dim t As New Timer With {.Interval = 150}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   'a dialog that a failed handler left open
+                                   If f.Modal AndAlso Now > deadline Then f.Close()
                                    If f.Modal AndAlso f.Visible AndAlso Not seen.Contains(f) Then
                                        seen.Add(f)
                                        'a dialog that no handler expects is closed, and fails the count below
@@ -97,10 +100,21 @@ Module UiHelper
         If image IsNot Nothing Then Answer(Sub() Click(main.btnOpen), Sub(d) ChooseFile(d, image))
         Return main
     End Function
+End Module
 
-    Public Sub CloseAllForms()
+'a fixture whose tests start from the default settings and leave no window open
+Public MustInherit Class FormTests
+    <SetUp>
+    Public Sub DefaultSettings()
+        Settings.TimeToUpdate = 7
+        Settings.UpdateIgnore = False
+        Settings.RotateReminderIgnore = False
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
         For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
     End Sub
-End Module
+End Class

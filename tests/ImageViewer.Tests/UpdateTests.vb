@@ -1,17 +1,11 @@
 <TestFixture>
 Public Class UpdateTests
+    Inherits FormTests
     Private server As Process
-
-    <SetUp>
-    Public Sub Fresh()
-        Settings.TimeToUpdate = 7
-        Settings.UpdateIgnore = False
-    End Sub
 
     <TearDown>
     Public Sub StopServer()
         If server IsNot Nothing AndAlso Not server.HasExited Then server.Kill()
-        CloseAllForms()
     End Sub
 
     'the stand-in update server, python's http.server, serving the given latest version on a free local port
