@@ -27,6 +27,9 @@ Public Class frmMain
         Me.SetStyle(ControlStyles.ResizeRedraw, True)
         Me.SetStyle(ControlStyles.UserPaint, True)
         AddHandler picMain.MouseDown, AddressOf picMain_MouseDown
+        ' Mono's libgdiplus draws nothing of an RGB bitmap shown 1:1 in a double-buffered control
+        ' (JPEG at 100%), so picMain paints straight to the screen (DoubleBuffered is protected).
+        GetType(Control).GetProperty("DoubleBuffered", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(picMain, False, Nothing)
     End Sub
 
     'Main Form Change Size for different resolutions + image open for cmdline

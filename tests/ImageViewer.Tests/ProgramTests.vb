@@ -51,10 +51,11 @@ Public Class ProgramTests
     Public Sub CommandLineOpensTheImage()
         MakeImage(Path.Combine(home, "my photo.png"), 400, 300, Imaging.ImageFormat.Png)
         MakeImage(Path.Combine(home, "photo.png"), 400, 300, Imaging.ImageFormat.Png)
-        'a path with spaces reaches the program quoted
-        For Each commandLine As String In {"""my photo.png""", "photo.png"}
+        MakeImage(Path.Combine(home, "photo.jpg"), 400, 300, Imaging.ImageFormat.Jpeg)
+        'a path with spaces reaches the program quoted; a JPEG has no alpha and turns its red a shade darker
+        For Each commandLine As String In {"""my photo.png""", "photo.png", "photo.jpg"}
             Dim screen As Bitmap = Start(commandLine)
-            Assert.IsTrue(Shows(screen, Red).HasValue, commandLine)
+            Assert.IsTrue(Shows(screen, If(commandLine = "photo.jpg", "#fe0000", Red)).HasValue, commandLine)
             Assert.IsTrue(Shows(screen, ToolUp).HasValue, commandLine)
             Assert.IsFalse(Shows(screen, ToolDisabled).HasValue, commandLine)
         Next
