@@ -581,6 +581,12 @@ Public Class frmMain
                     ' The "/" operator gives a floating ratio, so 3000/4000 is 0.75 rather than 0.
                     ' Landscape Letter at 1100 wide gives 825 high for a 4000x3000 image.
                     PageWidth = ImgHeight * (bufferbmp.Height / bufferbmp.Width)
+                    ' An image taller than the page's ratio would run off the paper, so it is
+                    ' fitted to the paper's short side instead.
+                    If PageWidth > pdoc.DefaultPageSettings.PaperSize.Width Then
+                        PageWidth = pdoc.DefaultPageSettings.PaperSize.Width
+                        ImgHeight = PageWidth * (bufferbmp.Width / bufferbmp.Height)
+                    End If
                     Dim PrintRect As New Rectangle(20, 20, ImgHeight - 40, PageWidth - 40)
                     Dim PrintRectScale As New Rectangle(0, 0, ImgHeight, PageWidth)
                     If GlobeVars.border = True Then
@@ -597,10 +603,15 @@ Public Class frmMain
                     ' Example: portrait Letter at 850 wide and a 4000x3000 image give 637.5,
                     ' stored as 638.
                     PageHeight = ImgWidth * (bufferbmp.Height / bufferbmp.Width)
+                    ' An image taller than the page's ratio is fitted to the paper height instead.
+                    If PageHeight > pdoc.DefaultPageSettings.PaperSize.Height Then
+                        PageHeight = pdoc.DefaultPageSettings.PaperSize.Height
+                        ImgWidth = PageHeight * (bufferbmp.Width / bufferbmp.Height)
+                    End If
                     ' The border insets the picture 20 on each side by starting at 20,20 and
                     ' taking 40 off each size. That gives 810x598 for the example above.
-                    Dim PrintRect As New Rectangle(20, 20, pdoc.DefaultPageSettings.PaperSize.Width - 40, PageHeight - 40)
-                    Dim PrintRectScale As New Rectangle(0, 0, pdoc.DefaultPageSettings.PaperSize.Width, PageHeight)
+                    Dim PrintRect As New Rectangle(20, 20, ImgWidth - 40, PageHeight - 40)
+                    Dim PrintRectScale As New Rectangle(0, 0, ImgWidth, PageHeight)
                     If GlobeVars.border = True Then
                         e.Graphics.DrawImage(bufferbmp, PrintRect)
                     Else

@@ -31,8 +31,10 @@ Public Class PrintTests
     End Sub
 
     'prints through pdoc_PrintPage onto a preview page and returns the area the image covers there
-    <TestCase(True, True, False), TestCase(True, False, True), TestCase(False, True, False), TestCase(False, False, False)>
-    Public Sub PrintPagePlacesTheImage(ByVal scaled As Boolean, ByVal border As Boolean, ByVal landscape As Boolean)
+    'an image taller than the page's ratio (400x900) is fitted to the paper's height, or its short side in landscape
+    <TestCase(True, True, False, 300), TestCase(True, False, True, 300), TestCase(False, True, False, 300), TestCase(False, False, False, 300), TestCase(True, False, False, 900), TestCase(True, True, True, 900)>
+    Public Sub PrintPagePlacesTheImage(ByVal scaled As Boolean, ByVal border As Boolean, ByVal landscape As Boolean, ByVal imageHeight As Integer)
+        If imageHeight <> 300 Then Answer(Sub() Click(main.btnOpen), Sub(d) ChooseFile(d, MakeImage(Path.Combine(TempDir(), "tall.png"), 400, imageHeight, Imaging.ImageFormat.Png)))
         Global.ImageViewer.GlobeVars.scaled = scaled
         Global.ImageViewer.GlobeVars.border = border
         Dim doc = CType(Field(main, "_pdoc"), Printing.PrintDocument)
@@ -42,10 +44,11 @@ Public Class PrintTests
         doc.Print()
         Dim page = CType(preview.GetPreviewPageInfo().Single().Image, Bitmap)
 
-        'scaled: the paper's width (its long side in landscape) keeping the 4:3 ratio; else the image's own 400x300
+        'scaled: the paper's width (its long side in landscape) keeping the image's ratio; else the image's own size
         Dim paper As Printing.PaperSize = doc.DefaultPageSettings.PaperSize
-        Dim width As Integer = If(scaled, If(landscape, paper.Height, paper.Width), 400)
-        Dim height As Integer = If(scaled, CInt(width * 0.75), 300)
+        Dim ratio As Double = imageHeight / 400
+        Dim width As Integer = If(scaled, Math.Min(If(landscape, paper.Height, paper.Width), CInt(If(landscape, paper.Width, paper.Height) / ratio)), 400)
+        Dim height As Integer = If(scaled, CInt(width * ratio), imageHeight)
         Dim inset As Integer = If(border, 20, 0)
         Dim expected As New Rectangle(inset, inset, width - If(scaled, 2 * inset, 0), height - If(scaled, 2 * inset, 0))
         expected.Intersect(New Rectangle(Point.Empty, page.Size))
