@@ -55,6 +55,7 @@ Public Class frmAbout
             ' selShow is hidden before the dialog opens. Each click builds a new updater form.
             updater.selShow.Visible = False
             updater.ShowDialog()
+            updater.Dispose()
         Catch ex As Exception
             MsgBox("There Was An Error Initializing The Updater, Reason: " & ex.Message, MsgBoxStyle.Exclamation, "Updater...")
         End Try

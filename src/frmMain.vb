@@ -34,7 +34,7 @@ Public Class frmMain
 
     'Main Form Change Size for different resolutions + image open for cmdline
     Private Sub frmMain_Load1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Any exception lands in the empty Catch and falls through to the disabled-button block
+        ' Any exception is reported in the Catch and falls through to the disabled-button block
         ' below. That includes a file that exists but cannot be read as an image. An error while
         ' sizing also skips the command line image.
         Try
@@ -175,7 +175,7 @@ Public Class frmMain
                 End If
             End If
         Catch ex As Exception
-            'exit sub
+            MsgBox("There Was An Error Opening The Image, Reason: " & ex.Message, MsgBoxStyle.Exclamation, "Image Viewer Error")
         End Try
         'disable dangerous operation buttons unless image is loaded
         btnZoomPlus.Image = My.Resources.BlueTool_ZoomPlus_DISABLED
@@ -259,6 +259,9 @@ Public Class frmMain
             If result = Windows.Forms.DialogResult.OK Then
                 'load the file from dialog
                 Dim bmp As New Bitmap(dlg.FileName)
+                'release the previous image and the file it holds
+                If origbmp IsNot Nothing Then origbmp.Dispose()
+                If bufferbmp IsNot Nothing Then bufferbmp.Dispose()
                 'set global values (original and buffer to load)
                 Me.bufferbmp = bmp
                 Me.origbmp = bmp
@@ -699,20 +702,22 @@ Public Class frmMain
             ' BMP), so a fresh copy with the same format is turned instead.
             origbmp = origbmp.Clone
             origbmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
+            'release the buffer and the shown image of the last turn as the new ones replace them
+            bufferbmp.Dispose()
             ' Zoom, fit-all and print all size from bufferbmp, so it is refreshed after each turn
             ' to pick up the swapped width and height.
             bufferbmp = origbmp.Clone
+            picMain.Image.Dispose()
             picMain.Image = origbmp
             'reset location
             pnlContainer.AutoScrollPosition = New Point(0, 0)
             picMain.Location = New Point(0, 0)
             'save image
-            FilePathLeft = (FilePath.Substring(0, FilePath.LastIndexOf(".")))
-            ' The copy goes beside the original with "_mod" before the last dot, so photo.jpg
-            ' becomes photo_mod.jpg, overwritten on each rotation. A path with no dot makes
-            ' Substring throw; by then the display is already rotated, and the Catch only reports
-            ' it.
-            FileExt = (FilePath.Substring(FilePath.LastIndexOf(".")))
+            FilePathLeft = IO.Path.Combine(IO.Path.GetDirectoryName(FilePath), IO.Path.GetFileNameWithoutExtension(FilePath))
+            ' The copy goes beside the original with "_mod" before the extension, so photo.jpg
+            ' becomes photo_mod.jpg, overwritten on each rotation; a name with no extension gets
+            ' "_mod" at its end.
+            FileExt = IO.Path.GetExtension(FilePath)
             origbmp.Save(FilePathLeft & "_mod" & FileExt, FormatRaw)
             'show reminder
             If AllowRotateReminder() = True Then
@@ -771,14 +776,17 @@ Public Class frmMain
             ' have to be kept in step.
             origbmp = origbmp.Clone
             origbmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
+            'release the buffer and the shown image of the last turn as the new ones replace them
+            bufferbmp.Dispose()
             bufferbmp = origbmp.Clone
+            picMain.Image.Dispose()
             picMain.Image = origbmp
             'reset location
             pnlContainer.AutoScrollPosition = New Point(0, 0)
             picMain.Location = New Point(0, 0)
             'save image
-            FilePathLeft = (FilePath.Substring(0, FilePath.LastIndexOf(".")))
-            FileExt = (FilePath.Substring(FilePath.LastIndexOf(".")))
+            FilePathLeft = IO.Path.Combine(IO.Path.GetDirectoryName(FilePath), IO.Path.GetFileNameWithoutExtension(FilePath))
+            FileExt = IO.Path.GetExtension(FilePath)
             origbmp.Save(FilePathLeft & "_mod" & FileExt, FormatRaw)
             'show reminder
             If AllowRotateReminder() = True Then

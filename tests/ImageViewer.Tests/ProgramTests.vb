@@ -22,12 +22,17 @@ Public Class ProgramTests
         End Using
     End Function
 
-    'starts the program with the given command line, waits for its window and returns the colours on screen
-    Private Function Start(ByVal commandLine As String) As Bitmap
+    'starts the program with the given command line, answers the message box of that title if one is given,
+    'waits for its window and returns the colours on screen
+    Private Function Start(ByVal commandLine As String, Optional ByVal message As String = Nothing) As Bitmap
         StopProgram()
         Dim info As New ProcessStartInfo("mono", """" & GetType(Global.ImageViewer.frmMain).Assembly.Location & """ " & commandLine) With {.UseShellExecute = False, .WorkingDirectory = home}
         info.EnvironmentVariables("HOME") = home
         program = Process.Start(info)
+        If message IsNot Nothing Then
+            Assert.AreNotEqual("", Run("timeout", "60 xdotool search --sync --onlyvisible --name """ & message & """").Trim())
+            Run("xdotool", "key Return")
+        End If
         Assert.AreNotEqual("", Run("timeout", "60 xdotool search --sync --onlyvisible --name ""Image Viewer 2.5""").Trim())
         Threading.Thread.Sleep(2000)
         Dim shot As String = Path.Combine(home, "screen.png")
@@ -60,7 +65,8 @@ Public Class ProgramTests
             Assert.IsFalse(Shows(screen, ToolDisabled).HasValue, commandLine)
         Next
         File.WriteAllText(Path.Combine(home, "notes.png"), "not an image")
-        Dim plain As Bitmap = Start("notes.png")
+        'a file that is no image is reported, then the window shows with its tools disabled
+        Dim plain As Bitmap = Start("notes.png", "Image Viewer Error")
         Assert.IsTrue(Shows(plain, ToolDisabled).HasValue)
         Assert.IsFalse(Shows(plain, ToolUp).HasValue)
     End Sub
