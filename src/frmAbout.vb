@@ -24,7 +24,7 @@ Public Class frmAbout
         btnExit.Image = My.Resources.GlossyButton_NormalBlue_UP
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkWeb.LinkClicked
+    Private Sub lnkWeb_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkWeb.LinkClicked
         Try
             ' Failures to launch the browser show a message instead of an unhandled exception.
             Call Process.Start("http://www.bluefield.example/")

@@ -33,7 +33,7 @@ Public Class frmMain
     End Sub
 
     'Main Form Change Size for different resolutions + image open for cmdline
-    Private Sub frmMain_Load1(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Any exception is reported in the Catch and falls through to the disabled-button block
         ' below. That includes a file that exists but cannot be read as an image. An error while
         ' sizing also skips the command line image.
