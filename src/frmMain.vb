@@ -579,19 +579,19 @@ Public Class frmMain
                 If pdoc.DefaultPageSettings.Landscape = True Then
                     ' PaperSize is in hundredths of an inch, as is the page Graphics by default.
                     ' In landscape the long side of the paper is used as the printed width.
-                    Dim ImgHeight As Integer = pdoc.DefaultPageSettings.PaperSize.Height
-                    Dim PageWidth As Integer = 0
+                    Dim ImgWidth As Integer = pdoc.DefaultPageSettings.PaperSize.Height
+                    Dim PageHeight As Integer = 0
                     ' The "/" operator gives a floating ratio, so 3000/4000 is 0.75 rather than 0.
                     ' Landscape Letter at 1100 wide gives 825 high for a 4000x3000 image.
-                    PageWidth = ImgHeight * (bufferbmp.Height / bufferbmp.Width)
+                    PageHeight = ImgWidth * (bufferbmp.Height / bufferbmp.Width)
                     ' An image taller than the page's ratio would run off the paper, so it is
                     ' fitted to the paper's short side instead.
-                    If PageWidth > pdoc.DefaultPageSettings.PaperSize.Width Then
-                        PageWidth = pdoc.DefaultPageSettings.PaperSize.Width
-                        ImgHeight = PageWidth * (bufferbmp.Width / bufferbmp.Height)
+                    If PageHeight > pdoc.DefaultPageSettings.PaperSize.Width Then
+                        PageHeight = pdoc.DefaultPageSettings.PaperSize.Width
+                        ImgWidth = PageHeight * (bufferbmp.Width / bufferbmp.Height)
                     End If
-                    Dim PrintRect As New Rectangle(20, 20, ImgHeight - 40, PageWidth - 40)
-                    Dim PrintRectScale As New Rectangle(0, 0, ImgHeight, PageWidth)
+                    Dim PrintRect As New Rectangle(20, 20, ImgWidth - 40, PageHeight - 40)
+                    Dim PrintRectScale As New Rectangle(0, 0, ImgWidth, PageHeight)
                     If GlobeVars.border = True Then
                         e.Graphics.DrawImage(bufferbmp, PrintRect)
                     Else
