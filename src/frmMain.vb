@@ -378,7 +378,7 @@ Public Class frmMain
             Dim zoom As Double = scalefactor * 100
             ' Math.Round hides the floating point drift from repeated 0.2 steps, so
             ' 1.4000000000000001 shows as 140%.
-            labzoomam.Text = "Zoom: " & CStr(Math.Round(zoom)) & "%"
+            labzoomam.Text = "Zoom: " & Math.Round(zoom) & "%"
         Catch ex As Exception
             'exit sub
         End Try

@@ -9,8 +9,8 @@ Public Class frmgame
         ' Next excludes its upper bound, so X runs 10 to 224 and the 48-pixel target's right edge
         ' stays at most 272, inside the 406-wide client area.
         Dim RanX As Integer = RanLoc1.Next(10, 225)
-        Dim RanLoc2 As New Random((RanLoc1.Next(10, 225)))
-        Dim RanLoc3 As New Random((RanLoc2.Next()))
+        Dim RanLoc2 As New Random(RanLoc1.Next(10, 225))
+        Dim RanLoc3 As New Random(RanLoc2.Next())
 
         ' Y runs 35 to 199, so the target's bottom edge reaches at most 247, above the panel that
         ' starts at 267.
@@ -27,7 +27,7 @@ Public Class frmgame
         Dim RanLoc1 As New Random
         Dim RanX As Integer = RanLoc1.Next(50, 295)
         Dim RanLoc2 As New Random()
-        Dim RanLoc3 As New Random((RanLoc2.Next()))
+        Dim RanLoc3 As New Random(RanLoc2.Next())
 
         ' Y runs 20 to 219, so the bottom edge reaches at most 267, exactly the top of the panel.
         Dim RanY As Integer = RanLoc3.Next(20, 220)
